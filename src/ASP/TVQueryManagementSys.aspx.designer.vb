@@ -5,6 +5,7 @@ Imports System.Web.UI.HtmlControls
 Namespace ASP
     Public Class tv_tvquerymanagementsys_aspx
         Inherits Global.DisplaySystem_TVQueryManagementSys
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
@@ -354,7 +355,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             __ctrl.ID = "divItemSelection"
             CType(__ctrl, IAttributeAccessor).SetAttribute("class", "LGBorder")
-            CType(__ctrl, IAttributeAccessor).SetAttribute("style", "height: 500px;" & vbCrLf & "                        overflow: auto; margin-top: 15px; margin-right: 10px; margin-left: 5px;margin-top: 1%;" & vbCrLf & " border: none;")
+            CType(__ctrl, IAttributeAccessor).SetAttribute("style", "height: 500px;" & vbCrLf & "                        overflow: auto; margin-right: 10px; margin-left: 5px;margin-top: 1%;" & vbCrLf & " border: none;")
             Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    "))
             Return __ctrl

@@ -98,7 +98,7 @@
                         </tbody>
                     </table>
                     <div id="divItemSelection" runat="server" class="LGBorder" style="height: 500px;
-                        overflow: auto; margin-top: 15px; margin-right: 10px; margin-left: 5px;margin-top: 1%;
+                        overflow: auto; margin-right: 10px; margin-left: 5px;margin-top: 1%;
  border: none;">
                     </div>
                      <input type="button" id="btnrefreshs" runat="server" style="display:none;" />
