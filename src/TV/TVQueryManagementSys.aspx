@@ -36,6 +36,70 @@
         
         
     </style>
+    <script type="text/javascript">
+        var createButtons = ['btnNRCreate', 'btnRVCreate', 'btnBRCreate'];
+        var tokenKinds = { NR: 'New Registration', RV: 'Revisit', BR: 'Booked Appointment' };
+
+        // Touching a box clicks its hidden create button. The boxes are looked up at each touch,
+        // since the UpdatePanel puts new ones in place whenever it refreshes.
+        document.addEventListener('click', function (e) {
+            var box = e.target.closest('.KioskBtnDiv');
+            var index = [].indexOf.call(document.querySelectorAll('.KioskBtnDiv'), box);
+            if (box && index >= 0) document.getElementById(createButtons[index]).click();
+        });
+
+        // Called by the body on load: from then on the UpdatePanel brings the next numbers up to date
+        // every 15 seconds, through a partial postback of btnrefreshs. The ticker is started here too,
+        // as the server starts it on the first load only and the page comes back after each token.
+        function TriggerClick() {
+            newsTicker();
+            setInterval(function () {
+                if (!Sys.WebForms.PageRequestManager.getInstance().get_isInAsyncPostBack())
+                    document.getElementById('btnrefreshs').click();
+            }, 15000);
+        }
+
+        // Shows the token slip (its number, its kind in words and the date) in the frame CallingPageDiv, and prints it.
+        function ShowPrintPreview(tokenNo, type, date) {
+            var frame = document.getElementById('CallingPageDiv');
+            frame.style.cssText += ';display: block; position: fixed; top: 60px; left: 50%; margin-left: -300px; background: #fff; z-index: 99998;';
+            var slip = frame.contentWindow.document;
+            slip.open();
+            slip.write('<html><body style="font-family: sans-serif; text-align: center;"><h2>Queue Management System</h2>'
+                + '<h1 id="TokenNo" style="font-size: 80px;">' + tokenNo + '</h1><h2 id="TokenKind">' + (tokenKinds[type] || type)
+                + '</h2><p id="TokenDate">' + date + '</p></body></html>');
+            slip.close();
+            frame.contentWindow.focus();
+            frame.contentWindow.print();
+            setTimeout(function () { frame.style.display = 'none'; }, 10000);
+        }
+
+        function ShowError(title, message) {
+            alert(title + '\n\n' + message);
+        }
+
+        // Scrolls the messages of divScroller from right to left, round and round.
+        function newsTicker() {
+            var scroller = document.getElementById('divScroller'), news = document.getElementById('divData');
+            if (!news || news.style.transform) return;
+            var x = scroller.offsetWidth;
+            news.style.transform = 'translateX(' + x + 'px)';
+            scroller.style.overflow = 'hidden';
+            news.style.cssText += ';display: inline-block; white-space: nowrap;';
+            setInterval(function () {
+                x = x < -news.offsetWidth ? scroller.offsetWidth : x - 2;
+                news.style.transform = 'translateX(' + x + 'px)';
+            }, 30);
+        }
+
+        // Plays the page's alert sound.
+        function soundDisp() {
+            var sound = document.querySelector('#AudioDiv audio');
+            sound.currentTime = 0;
+            var playing = sound.play();
+            if (playing) playing.catch(function () { });
+        }
+    </script>
 </head>
 <body onload="TriggerClick();">
 
