@@ -15,8 +15,8 @@ error_log $RUN/error.log;
 events {}
 http {
     access_log off;
-    client_body_temp_path $RUN;
-    fastcgi_temp_path $RUN;
+    client_body_buffer_size 1m;
+    fastcgi_max_temp_file_size 0;
     server {
         listen 127.0.0.1:$PORT;
         root $SITE;
