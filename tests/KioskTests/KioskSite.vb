@@ -16,6 +16,7 @@ Public Class KioskSite
             If line Is Nothing Then Throw New InvalidOperationException("start.sh stopped before the site was up")
             If line.StartsWith("Open ") Then Exit Do
         Loop
+        _site.StandardOutput.ReadToEndAsync()
         Using client As New HttpClient
             For attempt As Integer = 1 To 120
                 Try
