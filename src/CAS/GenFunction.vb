@@ -7,13 +7,17 @@ Namespace Cylaza.Mediware.CAS
         End Function
 
         ' The plain text of a code that another application made: AES-CBC with PKCS#7 padding, written as hex,
-        ' under the key and IV (hex) of the settings DecriptKey and DecriptIV followed by the key type.
+        ' under the key and IV (hex) of the settings DecriptKey and DecriptIV followed by the key type; empty for a code that is no such text.
         Public Function GetDecriptData(ByVal code As String, ByVal keyType As String) As String
             Using cipher As Aes = Aes.Create()
                 cipher.Key = HexToBytes(GetConfiguration("DecriptKey" & keyType))
                 cipher.IV = HexToBytes(GetConfiguration("DecriptIV" & keyType))
-                Dim data As Byte() = HexToBytes(code)
-                Return Encoding.UTF8.GetString(cipher.CreateDecryptor().TransformFinalBlock(data, 0, data.Length))
+                Try
+                    Dim data As Byte() = HexToBytes(code)
+                    Return Encoding.UTF8.GetString(cipher.CreateDecryptor().TransformFinalBlock(data, 0, data.Length))
+                Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is CryptographicException
+                    Return ""
+                End Try
             End Using
         End Function
 

@@ -19,7 +19,9 @@ Partial Class DisplaySystem_TVQueryManagementSys
                 Dim decData As String = _genFun.GetDecriptData(Trim(Request("verificationcode")), "A")
                 Session("UserCode") = Trim(Left(decData, 4))
                 Session("HoCode") = Trim(Right(decData, 2))
-                If IsNothing(Session("UserCode")) OrElse IsNothing(Session("HoCode")) Then
+                If Session("UserCode") = "" OrElse Session("HoCode") = "" Then
+                    Session("UserCode") = Nothing
+                    Session("HoCode") = Nothing
                     _genFun.RunScript(Me, "ShowError('Error','Failed to load from direct url');", True)
                     Exit Sub
                 End If
@@ -57,7 +59,7 @@ Partial Class DisplaySystem_TVQueryManagementSys
                 End If
             End If
         Catch ex As Exception
-            _genFun.RunScript(Me, "ShowError('Error','" & ex.Message & "');", False)
+            _genFun.RunScript(Me, "ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');", False)
 
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
@@ -74,7 +76,7 @@ Partial Class DisplaySystem_TVQueryManagementSys
             End If
 
         Catch ex As Exception
-            _genFun.RunScript(Me, "ShowError('Error','" & ex.Message & "');", False)
+            _genFun.RunScript(Me, "ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');", False)
 
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
@@ -129,7 +131,7 @@ Partial Class DisplaySystem_TVQueryManagementSys
                 divScroller.Visible = False
             End If
         Catch ex As Exception
-            _genFun.RunScript(Me, "ShowError('Error','" & ex.Message & "');", False)
+            _genFun.RunScript(Me, "ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');", False)
 
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
