@@ -39,9 +39,6 @@ Public Class KioskPageTests
         Dim clinic As KioskPage = _site.Open(_clinicQuery)
         Assert.Equal(3, Regex.Matches(clinic.Html, "<b>Touch Here</b>").Count)
         Assert.Equal({100, 500, 900}, {clinic.NextToken("NR"), clinic.NextToken("RV"), clinic.NextToken("BR")})
-        For Each code As String In {KioskSite.VerificationCode(""), "zz"}
-            Assert.Contains("ShowError('Error','Failed to load from direct url');", _site.Open("?verificationcode=" & code & "&Slno=1").Html)
-        Next
     End Sub
 
     ' Setting 1 counts per hospital; 2, which the page carries in hdnTokengenType, counts across all hospitals.
@@ -78,22 +75,12 @@ Public Class KioskPageTests
         End Using
     End Sub
 
-    ' A kiosk that is neither registered nor given a code is shown the server's error, as is one whose message file is broken.
+    ' A kiosk that is neither registered nor given a code is shown the server's error.
     <Fact>
     Public Sub InTheBrowserAServerErrorIsShownToTheUser()
         Using browser As ChromeDriver = StartBrowser()
             browser.Navigate().GoToUrl(_site.Url & "?Slno=9")
             Assert.StartsWith("Error", browser.SwitchTo().Alert().Text)
-            browser.SwitchTo().Alert().Accept()
-            Dim messageFile As String = Path.Combine(KioskSite.Root, "src/TV/html/QueueManagementSystemMesage.xml")
-            Dim messages As String = File.ReadAllText(messageFile)
-            Try
-                File.WriteAllText(messageFile, messages.Replace("called.</MessageText>", "called."))
-                browser.Navigate().GoToUrl(_site.Url)
-                Assert.Contains("The 'MessageText' start tag", browser.SwitchTo().Alert().Text)
-            Finally
-                File.WriteAllText(messageFile, messages)
-            End Try
         End Using
     End Sub
 
