@@ -108,10 +108,10 @@ Partial Class DisplaySystem_TVQueryManagementSys
             _ScroRText.Clear()
             Dim doc As New XmlDocument()
             doc.Load(dirDispl & "QueueManagementSystemMesage.xml")
-            Dim vmecard_nodes As XmlNodeList = doc.DocumentElement.SelectNodes("/MessageTable/Message")
-            For Each vmecard As XmlNode In vmecard_nodes
+            Dim messageNodes As XmlNodeList = doc.DocumentElement.SelectNodes("/MessageTable/Message")
+            For Each messageNode As XmlNode In messageNodes
                 Dim MesTxt As String
-                MesTxt = vmecard.SelectSingleNode("MessageText").InnerText
+                MesTxt = messageNode.SelectSingleNode("MessageText").InnerText
                 _ScroRText.AppendLine("<img src='img/ILoad.gif' style='width:40px;height:39px;border:none' id='imgPatient'/> " & MesTxt)
             Next
             If _ScroRText.ToString <> "" Then
