@@ -30,14 +30,12 @@ Partial Class DisplaySystem_TVQueryManagementSys
         If Page.IsPostBack = False Then
             Try
                 CreateScroller() 'LED to TV
-                Dim _TokenGenType As String = _genFun.GetConfiguration("QMSTokenGenerateType") 'Admin should set value=1 for region wise & 2 for Global token
-                hdnTokengenType.Value = _TokenGenType
+                hdnTokengenType.Value = _genFun.GetConfiguration("QMSTokenGenerateType") 'Admin should set value=1 for region wise & 2 for Global token
                 hdnRVStartToken.Value = _genFun.GetConfiguration("RevisitStartToken")
                 hdnNRStartToken.Value = _genFun.GetConfiguration("NewRegStartToken")
                 hdnBRStartToken.Value = _genFun.GetConfiguration("BookingStartToken")
                 CustomTokenDisplay()
             Catch ex As Exception
-                Dim _genFun As New GenFunction
                 _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             End Try
 
